@@ -1,4 +1,0 @@
-Partial Public Class KeyFrame_Hindi
-    Inherits System.Windows.Forms.UserControl
-
-End Class

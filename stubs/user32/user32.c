@@ -1,0 +1,28 @@
+/* Stand-in for the four user32.dll calls that MainForm declares, which Mono cannot have on
+ * this machine. It keeps the window that SetForegroundWindow was given and hands it back from
+ * GetForegroundWindow, and reports each keybd_event on standard error. Built as libuser32.so. */
+#include <stdint.h>
+#include <stdio.h>
+
+#define KEYEVENTF_KEYUP 0x2
+
+static int32_t foreground;
+
+int32_t GetForegroundWindow(void) { return foreground; }
+
+int32_t SetForegroundWindow(int32_t hwnd)
+{
+    foreground = hwnd;
+    return 1;
+}
+
+int64_t BringWindowToTop(int64_t hwnd) { return hwnd != 0; }
+
+int64_t keybd_event(uint8_t vk, uint8_t scan, int64_t flags, int64_t extra)
+{
+    (void)scan;
+    (void)extra;
+    fprintf(stderr, "keybd_event: key %u %s\n", vk, (flags & KEYEVENTF_KEYUP) ? "up" : "down");
+    fflush(stderr);
+    return 0;
+}
