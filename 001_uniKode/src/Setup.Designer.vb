@@ -3,15 +3,6 @@ Partial Public Class Setup
 
 #Region " Windows Form Designer generated code "
 
-    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing Then
-            If Not (components Is Nothing) Then
-                components.Dispose()
-            End If
-        End If
-        MyBase.Dispose(disposing)
-    End Sub
-
     Friend WithEvents uiGrpMethod As System.Windows.Forms.GroupBox
     Friend WithEvents uiRadSendIt As System.Windows.Forms.RadioButton
     Friend WithEvents uiRadCopyPaste As System.Windows.Forms.RadioButton
@@ -20,7 +11,6 @@ Partial Public Class Setup
     Friend WithEvents uiRadRollOver As System.Windows.Forms.RadioButton
     Friend WithEvents uiBtnOK As System.Windows.Forms.Button
     Friend WithEvents uiBtnCancel As System.Windows.Forms.Button
-    Private components As System.ComponentModel.IContainer
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.uiGrpMethod = New System.Windows.Forms.GroupBox
         Me.uiRadSendIt = New System.Windows.Forms.RadioButton
