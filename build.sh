@@ -8,4 +8,4 @@ dotnet build Tests/uniKode.Tests.vbproj
 export MONO_IOMAP=all LD_LIBRARY_PATH="$PWD/stubs/user32" PATH="$PWD/stubs:$PATH"
 export MONO_REGISTRY_PATH="$(mktemp -d)"
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48)
-xvfb-run -a mono "$runner/xunit.console.exe" Tests/bin/Debug/net48/uniKode.Tests.dll -parallel none -noshadow
+xvfb-run -a mono "$runner/xunit.console.exe" Tests/bin/Debug/net48/uniKode.Tests.dll -parallel none -noshadow -noappdomain

@@ -1,28 +1,68 @@
 ' MainForm as the program starts it: first-start defaults, the settings it reads, the Setup
-' dialog and how keys are delivered.
+' dialog, how keys are delivered, the link labels, the foreground hand-back and dragging.
 Public Class MainFormTests
 
     <Fact>
     Public Sub FirstStartWritesDefaultsAndOpensThankYouPageOnce()
-        Dim Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Dim Opened As String = Path.Combine(Folder, "opened.txt")
-        Directory.CreateDirectory(Folder)
-        File.WriteAllText(Path.Combine(Folder, "iexplore.exe"), "#!/bin/sh" & vbLf & "echo ""$*"" >> '" & Opened & "'" & vbLf)
-        Diagnostics.Process.Start("chmod", "+x " & Path.Combine(Folder, "iexplore.exe")).WaitForExit()
-        Dim OldPath As String = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", Folder & ":" & OldPath)
-        Try
-            ResetSettings()
-            StartedForm().Dispose()
-            Assert.Equal("True", Registre.RegValue_Read(RegRoot.HKLM, SettingsKey, "Installation-2.1c"))
-            Assert.Equal("Send-It", Registre.RegValue_Read(RegRoot.HKLM, SettingsKey, "Method"))
-            Assert.Equal("Click", Registre.RegValue_Read(RegRoot.HKLM, SettingsKey, "Input"))
-            StartedForm().Dispose()
-            Threading.Thread.Sleep(2000)
-            Assert.Equal(New String() {"http://solmeza.example/hindi/thankyou_unikode_hindi.html"}, File.ReadAllLines(Opened))
-        Finally
-            Environment.SetEnvironmentVariable("PATH", OldPath)
-        End Try
+        Assert.Equal(New String() {"http://solmeza.example/hindi/thankyou_unikode_hindi.html"}, OpenedAddresses(
+            Sub()
+                ResetSettings()
+                StartedForm().Dispose()
+                Assert.Equal("True", Registre.RegValue_Read(RegRoot.HKLM, SettingsKey, "Installation-2.1c"))
+                Assert.Equal("Send-It", Registre.RegValue_Read(RegRoot.HKLM, SettingsKey, "Method"))
+                Assert.Equal("Click", Registre.RegValue_Read(RegRoot.HKLM, SettingsKey, "Input"))
+                StartedForm().Dispose()
+            End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub LinkLabelsOpenTheirPages()
+        ResetSettings("Send-It", "Click")
+        Using Form As MainForm = StartedForm()
+            Assert.Equal(New String() {"http://solmeza.example/india/index.html",
+                                       "http://solmeza.example/india/india_tv.html",
+                                       "http://solmeza.example/india/india_radio.html"}, OpenedAddresses(
+                Sub()
+                    For Each Link As LinkLabel In {Form.uiLblVersion, Form.uiLinkLabel_TV, Form.uiLinkLabel_Radio}
+                        Fire(Link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Link.Links(0)))
+                        Threading.Thread.Sleep(500)
+                    Next
+                End Sub))
+        End Using
+    End Sub
+
+    Private Declare Function SetForegroundWindow Lib "user32" (ByVal hWnd As Int32) As Int32
+    Private Declare Function GetForegroundWindow Lib "user32" () As Int32
+
+    <Fact>
+    Public Sub ActivationHandsForegroundBackToTheLastOtherWindow()
+        ResetSettings("Send-It", "Click")
+        Using Form As MainForm = StartedForm()
+            Dim Move As New MouseEventArgs(MouseButtons.None, 0, 1, 1, 0)
+            SetForegroundWindow(4242)
+            Fire(Form, "OnMouseMove", Move)
+            SetForegroundWindow(Form.Handle.ToInt32)
+            Fire(Form, "OnMouseMove", Move)
+            Fire(Form, "OnActivated")
+            Assert.Equal(4242, GetForegroundWindow())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DraggingMovesTheFormToTheProposedCorner()
+        ResetSettings("Send-It", "Click")
+        Using Form As MainForm = StartedForm()
+            Dim Proposed As IntPtr = Marshal.AllocHGlobal(16)
+            Try
+                For Each Field As Integer() In {({0, 123}), ({4, 45}), ({8, 623}), ({12, 345})}
+                    Marshal.WriteInt32(Proposed, Field(0), Field(1))
+                Next
+                Fire(Form, "WndProc", Message.Create(Form.Handle, &H216, IntPtr.Zero, Proposed))
+                Assert.Equal(New Drawing.Point(123, 45), Form.Location)
+            Finally
+                Marshal.FreeHGlobal(Proposed)
+            End Try
+        End Using
     End Sub
 
     <Fact>
