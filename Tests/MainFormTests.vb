@@ -54,9 +54,7 @@ Public Class MainFormTests
         Using Form As MainForm = StartedForm()
             Dim Proposed As IntPtr = Marshal.AllocHGlobal(16)
             Try
-                For Each Field As Integer() In {({0, 123}), ({4, 45}), ({8, 623}), ({12, 345})}
-                    Marshal.WriteInt32(Proposed, Field(0), Field(1))
-                Next
+                Marshal.Copy(New Integer() {123, 45, 623, 345}, 0, Proposed, 4)
                 Fire(Form, "WndProc", Message.Create(Form.Handle, &H216, IntPtr.Zero, Proposed))
                 Assert.Equal(New Drawing.Point(123, 45), Form.Location)
             Finally
