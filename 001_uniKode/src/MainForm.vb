@@ -33,11 +33,11 @@ Partial Public Class MainForm
     ''' Win32 calls for foreground handling and raw key events; keybd_event is used only by the
     ''' clipboard path.
     ''' </summary>
-    Private Declare Function BringWindowToTop Lib "user32" (ByVal hWnd As Long) As Long
+    Private Declare Function BringWindowToTop Lib "user32" (ByVal hWnd As Int32) As Int32
     Private Declare Function GetForegroundWindow Lib "user32" () As Int32
     Private Declare Function SetForegroundWindow Lib "user32" (ByVal hWnd As Int32) As Int32
-    Declare Function keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, _
-     ByVal dwFlags As Long, ByVal dwExtraInfo As Long) As Long
+    Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, _
+     ByVal dwFlags As Int32, ByVal dwExtraInfo As IntPtr)
     Private Const WM_MOVING As Integer = &H216
     Private Const KEYEVENTF_KEYUP As Integer = &H2
     Private Const VK_CONTROL As Integer = 17

@@ -170,7 +170,7 @@ Partial Public Class KeyFrame_Hindi
         KeyButton63.Symbol = "ं"
         KeyButton63.KeyToolTip = "Bindu"
         KeyButton64.Symbol = "ः"
-        KeyButton64.KeyToolTip = "au"
+        KeyButton64.KeyToolTip = "Visarga"
         KeyButton65.Symbol = "ॐ"
         KeyButton65.KeyToolTip = "Om"
         KeyButton66.Symbol = "ॠ"

@@ -16,13 +16,12 @@ int32_t SetForegroundWindow(int32_t hwnd)
     return 1;
 }
 
-int64_t BringWindowToTop(int64_t hwnd) { return hwnd != 0; }
+int32_t BringWindowToTop(int32_t hwnd) { return hwnd != 0; }
 
-int64_t keybd_event(uint8_t vk, uint8_t scan, int64_t flags, int64_t extra)
+void keybd_event(uint8_t vk, uint8_t scan, uint32_t flags, uintptr_t extra)
 {
     (void)scan;
     (void)extra;
     fprintf(stderr, "keybd_event: key %u %s\n", vk, (flags & KEYEVENTF_KEYUP) ? "up" : "down");
     fflush(stderr);
-    return 0;
 }
