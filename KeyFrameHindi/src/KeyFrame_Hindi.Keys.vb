@@ -24,7 +24,7 @@ Partial Public Class KeyFrame_Hindi
 
     ''' <summary>
     ''' Holds the character of the last key reported by a click or, with hover selection on, by a
-    ''' hover. It is Nothing until the first report.
+    ''' hover. It is empty until the first report.
     ''' </summary>
     Public ReadOnly Property Symbol() As Object
         Get
